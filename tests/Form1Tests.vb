@@ -67,28 +67,30 @@ Public Class Form1Tests
         Assert.Equal("- neaktivní ", Control(Of Label)("Label6").Text)
     End Sub
 
-    ' Switch-over in the minute given by switchMinute, transmit through second 51 of the next
-    ' minute, receive again from its second 52.
-    Private Sub AssertCycle(radio As String, switchMinute As Single, onAir As String, idle As String)
+    ' Switch-over in the minute whose Datum_mmpul is switchHalfMinute, transmit through second 51
+    ' of the next minute, receive again from its second 52.
+    Private Sub AssertCycle(radio As String, switchHalfMinute As Single, onAir As String, idle As String)
         Control(Of RadioButton)(radio).Checked = True
         Control(Of CheckBox)("LNA").Checked = True
         For ss = 0 To 53
-            Tick(switchMinute, ss)
+            Tick(switchHalfMinute, ss)
             Assert.Equal("1000", Switches())
         Next
-        Tick(switchMinute, 54)
+        Tick(switchHalfMinute, 54)
         Assert.Equal("0100", Switches())
-        Tick(switchMinute, 58)
-        Assert.Equal("0110", Switches())
-        Tick(switchMinute, 59)
+        For ss = 55 To 58
+            Tick(switchHalfMinute, ss)
+            Assert.Equal("0110", Switches())
+        Next
+        Tick(switchHalfMinute, 59)
         Assert.Equal("0111", Switches())
         Assert.Equal("- ON AIR", Control(Of Label)(onAir).Text)
         Assert.Equal("- neaktivní", Control(Of Label)(idle).Text)
         For ss = 0 To 51
-            Tick(switchMinute + 0.5F, ss)
+            Tick(switchHalfMinute + 0.5F, ss)
             Assert.Equal("0111", Switches())
         Next
-        Tick(switchMinute + 0.5F, 52)
+        Tick(switchHalfMinute + 0.5F, 52)
         Assert.Equal("1000", Switches())
     End Sub
 
