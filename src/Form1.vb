@@ -30,9 +30,10 @@ Public Class Form1
         Call Makej()
     End Sub
     Private Sub Prave_nyni()
-        cas_nyni.Text = VB.Format(VB.Now, "HH.mm ss") & "  h.min s"
-        Datum_ss = VB.Format(VB.Now, "ss")
-        Datum_mm = VB.Format(VB.Now, "mm")
+        Datum = VB.Now
+        cas_nyni.Text = VB.Format(Datum, "HH.mm ss") & "  h.min s"
+        Datum_ss = VB.Format(Datum, "ss")
+        Datum_mm = VB.Format(Datum, "mm")
         ' Half the minute number. A nonzero fraction marks an odd minute, e.g. minute 37 gives
         ' 18.5.
         Datum_mmpul = Val(Datum_mm) / 2
