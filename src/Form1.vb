@@ -51,8 +51,8 @@ Public Class Form1
         End If
         ' TX sude
         If Radio3.Checked Then
-            ' This branch runs in odd minutes, so this mode transmits in the last seconds before
-            ' each even minute.
+            ' This branch runs in odd minutes and switches over at their end, so this mode
+            ' transmits in the even minute that follows.
             If Datum_mmpul - VB.Int(Datum_mmpul) <> 0 Then
                 Label5.Text = "- neaktivní"
                 Label6.Text = "- ON AIR"
